@@ -51,6 +51,9 @@ Public Class Form1
             If ckUnderscore.CheckState = CheckState.Checked Then
                 strCurFile = Replace(strCurFile, "_", " ")
             End If
+            If ckDVD.CheckState = CheckState.Checked Then
+                strCurFile = Replace(strCurFile, ".(DVD).", ".")
+            End If
             Dim intIndex As Integer
             If ckAddSpaces.CheckState = CheckState.Checked Then
                 ' Only the first dash decides, but Replace then changes every dash in the name.

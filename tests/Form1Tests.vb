@@ -76,6 +76,15 @@ Public Class Form1Tests
     End Sub
 
     <Fact>
+    Public Sub DoItTakesOutDVD()
+        MakeFiles("Movie.(DVD).avi", "Show.(DVD).Part1.avi", "Other.avi")
+        frmMain.ckDVD.Checked = True
+        DoIt(strFolder)
+        Assert.Equal({"Movie.avi", "Other.avi", "Show.Part1.avi"}, FilesOnDisk())
+        Assert.Equal({strFolder & "\Movie.avi", strFolder & "\Other.avi", strFolder & "\Show.Part1.avi"}, ListedFiles())
+    End Sub
+
+    <Fact>
     Public Sub DoItTrimsTheTrailingBackslashAndIgnoresBlankTexts()
         MakeFiles("a  b.txt")
         frmMain.ckMiscText.Checked = True
