@@ -62,6 +62,7 @@ Public Class Form1
                     If intIndex > 1 AndAlso Mid(strCurFile, intIndex - 1, 1) <> " " Then
                         strCurFile = Replace(strCurFile, "-", " -")
                     End If
+                    intIndex = InStr(strCurFile, "-")
                     If Mid(strCurFile, intIndex + 1, 1) <> " " Then
                         strCurFile = Replace(strCurFile, "-", "- ")
                     End If

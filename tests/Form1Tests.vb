@@ -85,6 +85,14 @@ Public Class Form1Tests
     End Sub
 
     <Fact>
+    Public Sub DoItPutsOneSpaceOnEitherSideOfTheDash()
+        MakeFiles("a-b.txt", "c -d.txt", "e- f.txt", "g - h.txt", "-i.txt")
+        frmMain.ckAddSpaces.Checked = True
+        DoIt(strFolder)
+        Assert.Equal({"- i.txt", "a - b.txt", "c - d.txt", "e - f.txt", "g - h.txt"}, FilesOnDisk())
+    End Sub
+
+    <Fact>
     Public Sub DoItTrimsTheTrailingBackslashAndIgnoresBlankTexts()
         MakeFiles("a  b.txt")
         frmMain.ckMiscText.Checked = True
