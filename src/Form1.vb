@@ -37,7 +37,10 @@ Public Class Form1
         ' Any failure ends the whole run, so files already moved stay renamed and the list shows
         ' only those.
         On Error GoTo HandleErrors
-        Dim strFiles() As String = System.IO.Directory.GetFiles(txtDirectoryPath.Text)
+        ' A drive root such as "C:\" is trimmed to "C:", which alone names that drive's current
+        ' folder, so the listing puts its backslash back.
+        Dim strFiles() As String = System.IO.Directory.GetFiles(txtDirectoryPath.Text & _
+            IIf(txtDirectoryPath.Text.EndsWith(":"), "\", ""))
         Dim strCurrentFile As String
         lstFiles.Items.Clear()
         For Each strCurrentFile In strFiles
