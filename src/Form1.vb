@@ -89,9 +89,9 @@ Public Class Form1
         MsgBox("Done")
         Exit Sub
 HandleErrors:
-        MsgBox("An error has ocurred!" & Chr(13) & Chr(10) & "Error: " & _
-            Err.Description & Chr(13) & Chr(10) & "Error Number:" & _
-            Err.Number & Chr(13) & Chr(10), vbOKOnly, "Error")
+        MsgBox("An error has ocurred!" & vbCrLf & "Error: " & _
+            Err.Description & vbCrLf & "Error Number:" & _
+            Err.Number & vbCrLf, vbOKOnly, "Error")
     End Sub
 
 End Class
