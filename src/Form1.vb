@@ -14,7 +14,7 @@ Public Class Form1
         Dim strCurrentFile As String
         With FolderBrowserDialog1
             .ShowDialog()
-            txtDirectoryPath.Text = .SelectedPath()
+            txtDirectoryPath.Text = .SelectedPath
         End With
         If txtDirectoryPath.Text = "" Then Exit Sub
         Dim strFiles() As String = System.IO.Directory.GetFiles(txtDirectoryPath.Text)
